@@ -43,6 +43,17 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property PasswordEntries() As Global.System.Collections.Specialized.StringCollection
+            Get
+                Return CType(Me("PasswordEntries"),Global.System.Collections.Specialized.StringCollection)
+            End Get
+            Set
+                Me("PasswordEntries") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
