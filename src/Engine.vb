@@ -142,10 +142,14 @@ Module Engine
             aes.Padding = PaddingMode.PKCS7
 
             Using ms = New MemoryStream()
-                Using cs = New CryptoStream(ms, aes.CreateDecryptor(), CryptoStreamMode.Write)
-                    cs.Write(encryptedData, 0, encryptedData.Length)
-                    cs.FlushFinalBlock()
-                End Using
+                Try
+                    Using cs = New CryptoStream(ms, aes.CreateDecryptor(), CryptoStreamMode.Write)
+                        cs.Write(encryptedData, 0, encryptedData.Length)
+                        cs.FlushFinalBlock()
+                    End Using
+                Catch ex As CryptographicException
+                    Throw New IncorrectPasswordException("You have an incorrect password!")
+                End Try
 
                 Return ms.ToArray()
             End Using
