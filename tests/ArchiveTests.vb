@@ -1,0 +1,86 @@
+Imports System.Diagnostics
+
+Public Class ArchiveTests
+
+    <Fact>
+    Public Sub CreateOpenAndExtractSelectedRoundTrip()
+        Run(Sub()
+                Dim folder As String = Scratch()
+                Dim a As String = Path.Combine(folder, "a.txt")
+                Dim b As String = Path.Combine(folder, "b.bin")
+                Dim archive As String = Path.Combine(folder, "pair.98")
+                File.WriteAllText(a, "first file")
+                Dim data(300 * 1024 - 1) As Byte
+                Call New Random(7).NextBytes(data)
+                File.WriteAllBytes(b, data)
+                Window.Show()
+                ChooseFiles("Open Files ...", a, b)
+                Window.ToolStripButton3.PerformClick()
+
+                ChooseFiles("Save As", archive)
+                Window.btnsave.PerformClick()
+                EnterPassword("p4ss")
+                WaitFor(Function() Window.TextBox1.Text.Contains("OK !"), "packing")
+                Assert.Contains("Packing Complete", Window.TextBox1.Text)
+
+                Window.ToolStripButton11.PerformClick()
+                ChooseFiles("Open Archive ...", archive)
+                Window.ToolStripButton6.PerformClick()
+                EnterPassword("p4ss")
+                WaitFor(Function() Window.TextBox1.Text.Contains("OK !"), "listing")
+                Assert.Equal({"a.txt|.txt|10 B", "b.bin|.bin|300 KB"}, Window.DataGridView2.Rows.Cast(Of DataGridViewRow)().
+                             Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value))))
+                Assert.Equal("Total Size : 300.01 KB", Window.lbtotal.Text)
+
+                Dim extracted As String = Path.Combine(folder, "out.bin")
+                Window.ToolStripButton11.PerformClick()
+                Window.DataGridView2.Rows(1).Selected = True
+                ChooseFiles("Extract to...", extracted)
+                Window.ToolStripButton2.PerformClick()
+                EnterPassword("p4ss")
+                WaitFor(Function() Window.TextBox1.Text.Contains("OK !"), "extracting")
+                Assert.Equal(data, File.ReadAllBytes(extracted))
+
+                Window.ToolStripButton3.PerformClick()
+                Assert.Equal("Open Files ...", Window.ToolStripButton3.Text)
+                Assert.Equal("Sytato - New Archive *", Window.Text)
+                Assert.Equal(0, Window.DataGridView1.Rows.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpenArchiveRefusesWrongAndEmptyPassword()
+        Run(Sub()
+                Window.Show()
+                ChooseFiles("Open Archive ...", Fixture)
+                Window.ToolStripButton6.PerformClick()
+                Dim wrongShown As Func(Of Boolean) = ExpectMessage("Please Check Again")
+                EnterPassword("wrong")
+                WaitFor(wrongShown, "the incorrect-password message")
+                WaitFor(Function() Window.TextBox1.Text.Contains("OK !"), "listing")
+                Assert.Contains("You have an incorrect password! Please Check Again", Window.TextBox1.Text)
+                Assert.Equal(0, Window.DataGridView2.Rows.Count)
+
+                ChooseFiles("Open Archive ...", Fixture)
+                Window.OpenArchiveToolStripMenuItem1.PerformClick()
+                Dim emptyShown As Func(Of Boolean) = ExpectMessage("Error")
+                EnterPassword("")
+                Assert.True(emptyShown())
+            End Sub)
+    End Sub
+
+    ' Sytato.Tests.exe, started with the archive as its command line, runs Sytato's own start (see
+    ' CommandLineHost), answers frmPassword and prints the viewer's rows.
+    <Fact>
+    Public Sub ArchiveOnCommandLineIsListedAfterPassword()
+        Dim start As New ProcessStartInfo("mono", """" & GetType(ArchiveTests).Assembly.Location & """ """ & Fixture & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        start.EnvironmentVariables("SYTATO_TEST_PASSWORD") = "secret"
+        Using host As Process = Process.Start(start)
+            Dim output As String = host.StandardOutput.ReadToEnd()
+            Assert.True(host.WaitForExit(60000))
+            Assert.Equal("Archive Viewer : " & Fixture & vbLf & "a.txt|.txt|11 B" & vbLf & "b.txt|.txt|29 B" & vbLf, output.Replace(vbCr, ""))
+        End Using
+    End Sub
+
+End Class
