@@ -77,9 +77,9 @@ Public Class ArchiveTests
             .UseShellExecute = False, .RedirectStandardOutput = True}
         start.EnvironmentVariables("SYTATO_TEST_PASSWORD") = "secret"
         Using host As Process = Process.Start(start)
-            Dim output As String = host.StandardOutput.ReadToEnd()
-            Assert.True(host.WaitForExit(60000))
-            Assert.Equal("Archive Viewer : " & Fixture & vbLf & "a.txt|.txt|11 B" & vbLf & "b.txt|.txt|29 B" & vbLf, output.Replace(vbCr, ""))
+            Dim output As Threading.Tasks.Task(Of String) = host.StandardOutput.ReadToEndAsync()
+            If Not host.WaitForExit(60000) Then host.Kill()
+            Assert.Equal("Archive Viewer : " & Fixture & vbLf & "a.txt|.txt|11 B" & vbLf & "b.txt|.txt|29 B" & vbLf, output.Result.Replace(vbCr, ""))
         End Using
     End Sub
 

@@ -6,6 +6,8 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartShowsMainWindowAndRegistersArchiveType()
         Run(Sub()
+                Registry.ClassesRoot.DeleteSubKeyTree(".98", False)
+                Registry.ClassesRoot.DeleteSubKeyTree("Sytato", False)
                 Window.Show()
                 Assert.NotNull(Window.Icon)
                 Assert.Equal("Sytato - New Archive *", Window.Text)

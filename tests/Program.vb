@@ -41,9 +41,13 @@ Module Program
 
     Private Function WaitForForm(name As String) As Form
         Do
-            Dim found As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso f.Visible)
-            If found IsNot Nothing Then Return found
-            Thread.Sleep(50)
+            Thread.Sleep(100)
+            Try
+                Dim found As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = name AndAlso f.IsHandleCreated AndAlso f.Visible)
+                If found IsNot Nothing Then Return found
+            Catch ex As InvalidOperationException
+                ' The UI thread changed OpenForms while it was read: read it again.
+            End Try
         Loop
     End Function
 

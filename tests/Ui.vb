@@ -5,6 +5,7 @@ Imports System.Threading
 ' default form instances for each test, and answers the modal dialogs the program shows.
 Module Ui
     Private ReadOnly answers As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly unexpected As New List(Of String)
 
     ' The default Form1 instance, the one the program's own code (FileOperation, the dialogs) uses.
     ReadOnly Property Window As Form1
@@ -33,7 +34,11 @@ Module Ui
                              failure = ExceptionDispatchInfo.Capture(ex)
                          Finally
                              SyncLock answers
+                                 If failure Is Nothing AndAlso unexpected.Count > 0 Then
+                                     failure = ExceptionDispatchInfo.Capture(New Exception("Unexpected message box: " & String.Join(", ", unexpected)))
+                                 End If
                                  answers.Clear()
+                                 unexpected.Clear()
                              End SyncLock
                              For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                  If f.InvokeRequired Then f.BeginInvoke(New MethodInvoker(AddressOf f.Close)) Else f.Dispose()
@@ -57,6 +62,7 @@ Module Ui
     End Sub
 
     ' Answers the next window titled title, once it shows, with action (on the window's own thread).
+    ' A message box that no test expects is closed, and fails the test.
     Sub Answer(title As String, action As Action(Of Form))
         SyncLock answers
             answers.Add(New KeyValuePair(Of String, Action(Of Form))(title, action))
@@ -110,6 +116,10 @@ Module Ui
             Dim action As Action(Of Form) = Nothing
             SyncLock answers
                 Dim i As Integer = answers.FindIndex(Function(a) a.Key = f.Text)
+                If i < 0 AndAlso f.Visible AndAlso f.GetType().Name = "MessageBoxForm" Then
+                    unexpected.Add(f.Text)
+                    f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                End If
                 If i < 0 OrElse Not f.Visible Then Continue For
                 action = answers(i).Value
                 answers.RemoveAt(i)
