@@ -98,19 +98,18 @@ Partial Class frmUnpack
         '
         Me.Label7.Location = New System.Drawing.Point(12, 128)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(280, 18)
+        Me.Label7.Size = New System.Drawing.Size(240, 18)
         Me.Label7.TabIndex = 7
         Me.Label7.Text = "Extract To :"
         '
         'LinkLabel1
         '
-        Me.LinkLabel1.Location = New System.Drawing.Point(298, 128)
+        Me.LinkLabel1.Location = New System.Drawing.Point(292, 128)
         Me.LinkLabel1.Name = "LinkLabel1"
-        Me.LinkLabel1.Size = New System.Drawing.Size(74, 18)
+        Me.LinkLabel1.Size = New System.Drawing.Size(80, 18)
         Me.LinkLabel1.TabIndex = 9
         Me.LinkLabel1.TabStop = True
         Me.LinkLabel1.Text = "Browse ..."
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TextBox2
         '
