@@ -1,6 +1,6 @@
 ' Stand-in for the framework's System.Management (WMI), which throws NotImplementedException
-' under Mono. It holds only what Benchmark calls: a searcher that answers
-' "SELECT <properties> FROM Win32_Processor" from this machine's /proc/cpuinfo.
+' under Mono. It holds only what Benchmark calls: a searcher that answers a query of
+' Win32_Processor with each processor's Name, read from this machine's /proc/cpuinfo.
 Imports System
 Imports System.Collections.Generic
 Imports System.IO
@@ -40,26 +40,13 @@ Namespace System.Management
         End Sub
 
         Public Function [Get]() As List(Of ManagementObject)
-            Dim m As Match = Regex.Match(query, "^\s*SELECT\s+(.+?)\s+FROM\s+(\w+)\s*$", RegexOptions.IgnoreCase)
+            Dim m As Match = Regex.Match(query, "^\s*SELECT\s+.+?\s+FROM\s+(\w+)\s*$", RegexOptions.IgnoreCase)
             If Not m.Success Then Throw New ManagementException("Invalid query")
-            If Not m.Groups(2).Value.Equals("Win32_Processor", StringComparison.OrdinalIgnoreCase) Then
+            If Not m.Groups(1).Value.Equals("Win32_Processor", StringComparison.OrdinalIgnoreCase) Then
                 Throw New ManagementException("Invalid class")
             End If
-            Dim wanted As String() = m.Groups(1).Value.Split(","c).Select(Function(p) p.Trim()).ToArray()
-
-            Dim result As New List(Of ManagementObject)
-            For Each processor As Dictionary(Of String, String) In ReadProcessors()
-                Dim all As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
-                    {"Name", ProcessorName(processor)},
-                    {"DeviceID", "CPU" & result.Count}
-                }
-                Dim selected As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-                For Each name As String In all.Keys
-                    If wanted.Contains("*") OrElse wanted.Contains(name, StringComparer.OrdinalIgnoreCase) Then selected(name) = all(name)
-                Next
-                result.Add(New ManagementObject(selected))
-            Next
-            Return result
+            Return ReadProcessors().Select(Function(processor) New ManagementObject(
+                New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {{"Name", ProcessorName(processor)}})).ToList()
         End Function
 
         ' One entry per physical package, as WMI lists Win32_Processor: the first logical CPU of each
