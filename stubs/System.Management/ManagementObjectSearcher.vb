@@ -55,7 +55,7 @@ Namespace System.Management
             Dim packages As New List(Of Dictionary(Of String, String))
             Dim seen As New HashSet(Of String)
             For Each block As String In Regex.Split(File.ReadAllText("/proc/cpuinfo"), "\n\s*\n")
-                Dim fields As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                Dim fields As New Dictionary(Of String, String)(StringComparer.Ordinal)
                 For Each line As String In block.Split(ControlChars.Lf)
                     Dim colon As Integer = line.IndexOf(":"c)
                     If colon > 0 Then fields(line.Substring(0, colon).Trim()) = line.Substring(colon + 1).Trim()
