@@ -61,6 +61,8 @@ Module Cmd
     ' Mono hands a started program its command line through shell-style parsing, which drops the
     ' backslashes: C:\Windows\Temp\* arrives as C:WindowsTemp*. So the folder is found again by
     ' walking down from the drive folder through the subfolders whose names the path starts with.
+    ' What is left must be the file pattern, which begins with a wildcard in every call Sytato makes;
+    ' anything else left over names a folder that is not there.
     Private Function Del(args As String()) As Integer
         Dim recursive As Boolean = args.Any(Function(a) a.StartsWith("/") AndAlso a.ToLower().Contains("/s"))
         Dim target As String = args.LastOrDefault(Function(a) Not a.StartsWith("/"))
@@ -87,7 +89,7 @@ Module Cmd
             rest = rest.Substring(name.Length)
         Loop
 
-        If rest.Contains("/") OrElse rest.Contains("..") Then
+        If rest.Contains("/") OrElse rest.Contains("..") OrElse Not (rest.StartsWith("*") OrElse rest.StartsWith("?")) Then
             Console.WriteLine("The system cannot find the path specified.")
             Return 1
         End If
