@@ -26,9 +26,9 @@ Public Class Benchmark
     End Sub
 
     Private Sub Benchmark_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        cbDataSize.Items.Add("1MB")
+        cbDataSize.Items.Add("10MB")
         cbDataSize.Items.Add("64MB")
-        cbDataSize.Items.Add("128MB")
-        cbDataSize.Items.Add("256MB")
         ' Setting the index raises SelectedIndexChanged, which allocates data. It must come before
         ' RunWorkerAsync, because DoWork fills data at once.
         cbDataSize.SelectedIndex = 0
@@ -41,11 +41,11 @@ Public Class Benchmark
 
     Private Sub cbDataSize_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbDataSize.SelectedIndexChanged
         Select Case cbDataSize.SelectedItem.ToString
-            Case "64MB"
+            Case "1MB"
                 dataSize = 1048576
-            Case "128MB"
+            Case "10MB"
                 dataSize = 10485760
-            Case "256MB"
+            Case "64MB"
                 dataSize = 67108864
         End Select
 
@@ -92,7 +92,9 @@ Public Class Benchmark
         Dim bgw As BackgroundWorker = DirectCast(sender, BackgroundWorker)
 
         While Not bgw.CancellationPending
-            ' Each pass uses fresh random bytes, which barely compress.
+            ' Each pass uses fresh random bytes, which barely compress. It keeps its own reference,
+            ' because a new size replaces the field while the pass runs.
+            Dim data As Byte() = Me.data
             rand.NextBytes(data)
 
             ' Compression
@@ -111,8 +113,9 @@ Public Class Benchmark
 
             Dim decompressionTime As Long = sw.ElapsedMilliseconds
 
-            Dim compressionPercent As Integer = CInt(sw.ElapsedMilliseconds / compressionTime * 100)
-            Dim decompressionPercent As Integer = CInt(sw.ElapsedMilliseconds / decompressionTime * 100)
+            ' Each bar shows its share of the pass.
+            Dim compressionPercent As Integer = CInt(compressionTime / Math.Max(1, compressionTime + decompressionTime) * 100)
+            Dim decompressionPercent As Integer = CInt(decompressionTime / Math.Max(1, compressionTime + decompressionTime) * 100)
 
             ' Controls belong to the UI thread, so updates go through Invoke.
             Me.Invoke(Sub()
@@ -155,12 +158,15 @@ Public Class Benchmark
     Private Sub GetSystemInfo()
         Try
 
-            Dim searcher As New ManagementObjectSearcher("SELECT Name FROM Win32_Processor")
-            For Each obj As ManagementObject In searcher.Get()
-                Dim processorName As String = obj("Name").ToString()
+            Using searcher As New ManagementObjectSearcher("SELECT Name FROM Win32_Processor"), results As ManagementObjectCollection = searcher.Get()
+                For Each obj As ManagementObject In results
+                    Using obj
+                        Dim processorName As String = obj("Name").ToString()
 
-                UpdateLabel(Me.Label7, processorName)
-            Next
+                        UpdateLabel(Me.Label7, processorName)
+                    End Using
+                Next
+            End Using
         Catch ex As ManagementException
             MessageBox.Show("An error occurred while querying for WMI data: " & ex.Message)
         End Try

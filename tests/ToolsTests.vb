@@ -78,6 +78,10 @@ Public Class ToolsTests
                 Dim bench As Benchmark = Global.Sytato.My.MyProject.Forms.Benchmark
                 WaitFor(Function() bench.lblCompressionTime.Text <> "000 ms" AndAlso Not bench.Label7.Text.StartsWith("%%"), "a benchmark pass")
                 Assert.Matches("^\d+ ms$", bench.lblDecompressionTime.Text)
+                ' Each bar shows its share of the pass, over the size that the size box shows.
+                Assert.InRange(bench.progressCompression.Value + bench.progressDecompression.Value, 99, 101)
+                Assert.Equal("1MB", bench.cbDataSize.Text)
+                Assert.Equal(1024 * 1024, CType(GetType(Benchmark).GetField("data", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(bench), Byte()).Length)
                 Assert.NotEmpty(bench.Label7.Text)
                 bench.Close()
                 Assert.False(bench.bgWorkerBenchmark.IsBusy)

@@ -1,6 +1,7 @@
 ' Stand-in for the framework's System.Management (WMI), which throws NotImplementedException
 ' under Mono. It holds only what Benchmark calls: a searcher that answers a query of
-' Win32_Processor with each processor's Name, read from this machine's /proc/cpuinfo.
+' Win32_Processor with each processor's Name, read from this machine's /proc/cpuinfo. It holds no
+' native handles, so Dispose has nothing to release.
 Imports System
 Imports System.Collections.Generic
 Imports System.IO
@@ -18,6 +19,8 @@ Namespace System.Management
     End Class
 
     Public Class ManagementObject
+        Implements IDisposable
+
         Private ReadOnly properties As Dictionary(Of String, Object)
 
         Friend Sub New(properties As Dictionary(Of String, Object))
@@ -30,24 +33,42 @@ Namespace System.Management
                 Return properties(propertyName)
             End Get
         End Property
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
+    Public Class ManagementObjectCollection
+        Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
+        Implements IDisposable
+
         Private ReadOnly query As String
 
         Public Sub New(queryString As String)
             query = queryString
         End Sub
 
-        Public Function [Get]() As List(Of ManagementObject)
+        Public Function [Get]() As ManagementObjectCollection
             Dim m As Match = Regex.Match(query, "^\s*SELECT\s+.+?\s+FROM\s+(\w+)\s*$", RegexOptions.IgnoreCase)
             If Not m.Success Then Throw New ManagementException("Invalid query")
             If Not m.Groups(1).Value.Equals("Win32_Processor", StringComparison.OrdinalIgnoreCase) Then
                 Throw New ManagementException("Invalid class")
             End If
-            Return ReadProcessors().Select(Function(processor) New ManagementObject(
-                New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {{"Name", ProcessorName(processor)}})).ToList()
+            Dim results As New ManagementObjectCollection()
+            results.AddRange(ReadProcessors().Select(Function(processor) New ManagementObject(
+                New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {{"Name", ProcessorName(processor)}})))
+            Return results
         End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
         ' One entry per physical package, as WMI lists Win32_Processor: the first logical CPU of each
         ' "physical id" (a machine without that field counts as one package).
