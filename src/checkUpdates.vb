@@ -29,11 +29,14 @@ Public Class checkUpdates
                 Panel1.Visible = False
                 Label2.Visible = True
                 Button2.Visible = True
-            Else
+            ElseIf latestVersion IsNot Nothing Then
                 MsgBox("You are using the Latest Version!", vbInformation, "There is no update")
+            Else
+                Label1.Text = "Checking Update failed!"
             End If
         Else
             MsgBox("Checking Update failed!", vbExclamation, "No Connection")
+            Label1.Text = "Checking Update failed!"
         End If
     End Sub
 
@@ -91,7 +94,7 @@ Public Class checkUpdates
                             fileStream.Write(buffer, 0, bytesRead)
 
                             totalBytesRead += bytesRead
-                            Dim progressPercentage As Integer = CInt((totalBytesRead * 100) / totalBytesToRead)
+                            Dim progressPercentage As Integer = If(totalBytesToRead > 0, CInt((totalBytesRead * 100) / totalBytesToRead), 0)
                             worker.ReportProgress(progressPercentage)
                         Loop While bytesRead > 0
                         fileStream.Close()
@@ -134,6 +137,11 @@ Public Class checkUpdates
                 MsgBox("The program will exit automatically and start the update installation.", vbInformation, "Downloading the Update Successfully!")
                 Process.Start(localFilePath)
                 Application.Exit()
+            Else
+                ' Drop what was downloaded and give the button back for another try.
+                File.Delete(localFilePath)
+                Button2.Text = "Download Now"
+                Button2.Enabled = True
             End If
         End If
     End Sub
