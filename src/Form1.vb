@@ -28,13 +28,15 @@ Public Class Form1
         Try
 
             ' Remove .98 extension key
-            Registry.ClassesRoot.DeleteSubKey(".98")
+            Registry.ClassesRoot.DeleteSubKey(".98", False)
 
             ' Remove Sytato file type key
-            Registry.ClassesRoot.DeleteSubKeyTree("Sytato")
+            Registry.ClassesRoot.DeleteSubKeyTree("Sytato", False)
 
             ' Refresh system icon cache
             SHChangeNotify(&H8000000, &H1000, IntPtr.Zero, IntPtr.Zero)
+        Catch ex As UnauthorizedAccessException
+            MsgBox("The .98 file type could not be removed: " & ex.Message, vbExclamation, "Error")
         Catch ex As Exception
             ' Handle the error if necessary
         End Try

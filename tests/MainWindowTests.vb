@@ -17,6 +17,11 @@ Public Class MainWindowTests
                 Window.RemToolStripMenuItem.PerformClick()
                 Assert.Null(Registry.ClassesRoot.OpenSubKey(".98"))
                 Assert.Null(Registry.ClassesRoot.OpenSubKey("Sytato"))
+
+                ' With the extension key already gone, the file type key is still removed.
+                Registry.ClassesRoot.CreateSubKey("Sytato").Close()
+                Window.RemToolStripMenuItem.PerformClick()
+                Assert.Null(Registry.ClassesRoot.OpenSubKey("Sytato"))
             End Sub)
     End Sub
 
