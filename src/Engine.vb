@@ -45,6 +45,7 @@ Module Engine
             End If
         Catch ex As Exception
             worker.ReportProgress(0, "Error: " & ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -59,7 +60,7 @@ Module Engine
                         End If
 
                         Dim lengthBytes = New Byte(3) {}
-                        bytesRead = defaud.Read(lengthBytes, 0, 4)
+                        bytesRead = ReadFully(defaud, lengthBytes)
 
                         If bytesRead = 0 Then
                             Exit While
@@ -68,7 +69,7 @@ Module Engine
                         Dim length As Integer = BitConverter.ToInt32(lengthBytes, 0)
                         Dim encryptedFileName As String = ReadString(defaud)
                         Dim encryptedData(length - 1) As Byte
-                        defaud.Read(encryptedData, 0, length)
+                        ReadFully(defaud, encryptedData)
 
                         Dim salt = New Byte(15) {}
                         Array.Copy(encryptedData, 0, salt, 0, 16)
@@ -158,8 +159,9 @@ Module Engine
 
     Public Function GenerateRandomBytes(length As Integer) As Byte()
         Dim bytes = New Byte(length - 1) {}
-        Dim rng = New RNGCryptoServiceProvider()
-        rng.GetBytes(bytes)
+        Using rng = New RNGCryptoServiceProvider()
+            rng.GetBytes(bytes)
+        End Using
         Return bytes
     End Function
 
@@ -178,15 +180,27 @@ Module Engine
         Dim length As Integer = BitConverter.ToInt32(ReadBytes(stream, 4), 0)
 
         Dim bytes() As Byte = New Byte(length - 1) {}
-        stream.Read(bytes, 0, bytes.Length)
+        ReadFully(stream, bytes)
 
         Return Encoding.UTF8.GetString(bytes)
     End Function
 
     Function ReadBytes(stream As Stream, count As Integer) As Byte()
         Dim bytes() As Byte = New Byte(count - 1) {}
-        stream.Read(bytes, 0, bytes.Length)
+        ReadFully(stream, bytes)
         Return bytes
+    End Function
+
+    ' Read may return fewer bytes than asked for; this reads until the buffer is full or the stream
+    ' ends, and returns how many bytes it read.
+    Function ReadFully(stream As Stream, bytes As Byte()) As Integer
+        Dim total As Integer = 0
+        Dim count As Integer = -1
+        While total < bytes.Length AndAlso count <> 0
+            count = stream.Read(bytes, total, bytes.Length - total)
+            total += count
+        End While
+        Return total
     End Function
 
     Function ComputeSHA256Hash(data As Byte(), salt As Byte()) As Byte()

@@ -372,7 +372,7 @@ Public Class Form1
 
                         ' Read the entry path length, entry path, and entry length
                         Dim pathLengthBytes(3) As Byte
-                        Dim pathLengthRead As Integer = decompressionStream.Read(pathLengthBytes, 0, 4)
+                        Dim pathLengthRead As Integer = ReadFully(decompressionStream, pathLengthBytes)
                         If pathLengthRead = 0 Then Exit While
                         Dim encryptedPathLength As Integer = BitConverter.ToInt32(pathLengthBytes, 0)
 
@@ -452,7 +452,7 @@ Public Class Form1
                         End If
                         ' Read the entry path length, entry path, and entry length
                         Dim pathLengthBytes(3) As Byte
-                        Dim pathLengthRead As Integer = decompressionStream.Read(pathLengthBytes, 0, 4)
+                        Dim pathLengthRead As Integer = ReadFully(decompressionStream, pathLengthBytes)
                         If pathLengthRead = 0 Then Exit While
                         Dim encryptedPathLength As Integer = BitConverter.ToInt32(pathLengthBytes, 0)
 
@@ -487,7 +487,7 @@ Public Class Form1
         Catch ex As Exception
             worker.ReportProgress(0, "An error occurred while extracting the file: " & ex.Message)
 
-            e.Cancel = True
+            Throw
         End Try
 
     End Sub
@@ -587,7 +587,7 @@ Public Class Form1
             End If
         Catch ex As Exception
             MessageBox.Show("Error" & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-
+            Throw
         End Try
 
     End Sub
@@ -688,7 +688,11 @@ Public Class Form1
 
                 If extractDialog.ShowDialog() = DialogResult.OK Then
                     Dim outputPath As String = extractDialog.FileName
-                    bgWorker.RunWorkerAsync(New Object() {archivePath, selectedName, password, outputPath})
+                    If bgWorker.IsBusy Then
+                        MessageBox.Show("Please wait until the current extraction is complete.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        bgWorker.RunWorkerAsync(New Object() {archivePath, selectedName, password, outputPath})
+                    End If
 
                 End If
             Else
@@ -759,7 +763,7 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show("Error" & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Invoke(New MethodInvoker(Sub() TextBox1.Text = ex.Message))
-
+            Throw
         End Try
     End Sub
 
@@ -792,7 +796,7 @@ Public Class Form1
         ElseIf e.Error IsNot Nothing Then
             ' Error occurred
             Prog1.Value = 0
-            TextBox1.AppendText("OK !" & vbCrLf)
+            TextBox1.AppendText("Error: " & e.Error.Message & vbCrLf)
             lbpersen.Text = "OK"
             MenuStrip1.Enabled = True
             ToolStrip1.Enabled = True
@@ -932,10 +936,12 @@ Public Class Form1
                     AppendText(line & Environment.NewLine)
                 End While
 
-                ' Scroll back to the top after the output is complete
-                TextBox1.SelectionStart = 0
-                TextBox1.SelectionLength = 0
-                TextBox1.ScrollToCaret()
+                ' Scroll back to the top after the output is complete, on the text box's own thread
+                Me.Invoke(New MethodInvoker(Sub()
+                                                TextBox1.SelectionStart = 0
+                                                TextBox1.SelectionLength = 0
+                                                TextBox1.ScrollToCaret()
+                                            End Sub))
             End Using
         Catch ex As Exception
             ' Handle any errors that occur while reading the output

@@ -20,6 +20,10 @@ Public Class frmUnpack
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If Form1.UnpackWorker.IsBusy Then
+            MessageBox.Show("Please wait until the current extraction is complete.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return
+        End If
         If Label1.Enabled Then
             Form1.archivePath = Label5.Text
         End If

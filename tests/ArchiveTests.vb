@@ -41,10 +41,39 @@ Public Class ArchiveTests
                 WaitFor(Function() Window.TextBox1.Text.Contains("OK !"), "extracting")
                 Assert.Equal(data, File.ReadAllBytes(extracted))
 
+                Window.ToolStripButton11.PerformClick()
+                ChooseFiles("Extract to...", Path.Combine(folder, "wrong.bin"))
+                Window.ToolStripButton2.PerformClick()
+                EnterPassword("wrong")
+                WaitFor(Function() Window.TextBox1.Text.Contains("Error: ") OrElse Window.TextBox1.Text.Contains("cancelled"), "the failed extraction")
+                Assert.Contains("Error: You have an incorrect password!", Window.TextBox1.Text)
+                Assert.False(File.Exists(Path.Combine(folder, "wrong.bin")))
+
                 Window.ToolStripButton3.PerformClick()
                 Assert.Equal("Open Files ...", Window.ToolStripButton3.Text)
                 Assert.Equal("Sytato - New Archive *", Window.Text)
                 Assert.Equal(0, Window.DataGridView1.Rows.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CreateArchiveReportsAFileThatCannotBeRead()
+        Run(Sub()
+                Dim folder As String = Scratch()
+                Dim gone As String = Path.Combine(folder, "gone.txt")
+                File.WriteAllText(gone, "x")
+                Window.Show()
+                ChooseFiles("Open Files ...", gone)
+                Window.ToolStripButton3.PerformClick()
+                File.Delete(gone)
+
+                ChooseFiles("Save As", Path.Combine(folder, "gone.98"))
+                Window.btnsave.PerformClick()
+                Dim shown As Func(Of Boolean) = ExpectMessage("Error")
+                EnterPassword("p4ss")
+                WaitFor(shown, "the error message")
+                WaitFor(Function() Window.TextBox1.Text.Contains("Error:System.IO.FileNotFoundException"), "the failed packing")
+                Assert.DoesNotContain("OK !", Window.TextBox1.Text)
             End Sub)
     End Sub
 

@@ -70,4 +70,27 @@ Public Class UnpackTests
             End Sub)
     End Sub
 
+    ' Stream.Read may return fewer bytes than asked for, as a decompressing stream does at the end
+    ' of its buffer; the entry's name must still be read whole.
+    <Fact>
+    Public Sub ReadStringReadsANameThatArrivesInPieces()
+        Using stream As New MemoryStream()
+            WriteString(stream, "a-longer-name.txt")
+            Assert.Equal("a-longer-name.txt", ReadString(New TrickleStream(stream.ToArray())))
+        End Using
+    End Sub
+
+    ' Hands out at most three bytes a read.
+    Private Class TrickleStream
+        Inherits MemoryStream
+
+        Public Sub New(bytes As Byte())
+            MyBase.New(bytes)
+        End Sub
+
+        Public Overrides Function Read(buffer As Byte(), offset As Integer, count As Integer) As Integer
+            Return MyBase.Read(buffer, offset, Math.Min(count, 3))
+        End Function
+    End Class
+
 End Class
