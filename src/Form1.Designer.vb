@@ -103,10 +103,10 @@ Partial Class Form1
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.RemoveFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RemoveAllFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CommandToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CommandLineToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SystemInformationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator()
-        Me.BenchmarkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CleanWindowsTemporaryFilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClearPrefetchFilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpContentToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -114,7 +114,7 @@ Partial Class Form1
         Me.CheckForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator()
         Me.AboutSytatoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.BenchmarkToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BenchmarkToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RemToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SplitContainer1.Panel1.SuspendLayout()
         Me.SplitContainer1.Panel2.SuspendLayout()
@@ -705,7 +705,7 @@ Partial Class Form1
         '
         Me.MenuStrip1.BackgroundImage = My.Resources.Resources.toolbar2
         Me.MenuStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.CommandToolStripMenuItem, Me.HelpToolStripMenuItem, Me.BenchmarkToolStripMenuItem1, Me.RemToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.EditToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.HelpToolStripMenuItem, Me.BenchmarkToolStripMenuItem, Me.RemToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
@@ -808,31 +808,31 @@ Partial Class Form1
         Me.RemoveAllFileToolStripMenuItem.Size = New System.Drawing.Size(228, 22)
         Me.RemoveAllFileToolStripMenuItem.Text = "Remove All File"
         '
-        'CommandToolStripMenuItem
+        'ToolsToolStripMenuItem
         '
-        Me.CommandToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CommandLineToolStripMenuItem, Me.ToolStripSeparator11, Me.BenchmarkToolStripMenuItem, Me.ClearPrefetchFilesToolStripMenuItem})
-        Me.CommandToolStripMenuItem.Name = "CommandToolStripMenuItem"
-        Me.CommandToolStripMenuItem.Size = New System.Drawing.Size(46, 20)
-        Me.CommandToolStripMenuItem.Text = "&Tools"
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SystemInformationToolStripMenuItem, Me.ToolStripSeparator11, Me.CleanWindowsTemporaryFilesToolStripMenuItem, Me.ClearPrefetchFilesToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
+        Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(46, 20)
+        Me.ToolsToolStripMenuItem.Text = "&Tools"
         '
-        'CommandLineToolStripMenuItem
+        'SystemInformationToolStripMenuItem
         '
-        Me.CommandLineToolStripMenuItem.Image = My.Resources.Resources.explorer_exe_14_100_11
-        Me.CommandLineToolStripMenuItem.Name = "CommandLineToolStripMenuItem"
-        Me.CommandLineToolStripMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.CommandLineToolStripMenuItem.Text = "System Information"
+        Me.SystemInformationToolStripMenuItem.Image = My.Resources.Resources.explorer_exe_14_100_11
+        Me.SystemInformationToolStripMenuItem.Name = "SystemInformationToolStripMenuItem"
+        Me.SystemInformationToolStripMenuItem.Size = New System.Drawing.Size(241, 22)
+        Me.SystemInformationToolStripMenuItem.Text = "System Information"
         '
         'ToolStripSeparator11
         '
         Me.ToolStripSeparator11.Name = "ToolStripSeparator11"
         Me.ToolStripSeparator11.Size = New System.Drawing.Size(238, 6)
         '
-        'BenchmarkToolStripMenuItem
+        'CleanWindowsTemporaryFilesToolStripMenuItem
         '
-        Me.BenchmarkToolStripMenuItem.Image = My.Resources.Resources.dataclen_dll_14_100_2
-        Me.BenchmarkToolStripMenuItem.Name = "BenchmarkToolStripMenuItem"
-        Me.BenchmarkToolStripMenuItem.Size = New System.Drawing.Size(241, 22)
-        Me.BenchmarkToolStripMenuItem.Text = "Clean Windows Temporary Files"
+        Me.CleanWindowsTemporaryFilesToolStripMenuItem.Image = My.Resources.Resources.dataclen_dll_14_100_2
+        Me.CleanWindowsTemporaryFilesToolStripMenuItem.Name = "CleanWindowsTemporaryFilesToolStripMenuItem"
+        Me.CleanWindowsTemporaryFilesToolStripMenuItem.Size = New System.Drawing.Size(241, 22)
+        Me.CleanWindowsTemporaryFilesToolStripMenuItem.Text = "Clean Windows Temporary Files"
         '
         'ClearPrefetchFilesToolStripMenuItem
         '
@@ -880,11 +880,11 @@ Partial Class Form1
         Me.AboutSytatoToolStripMenuItem.Size = New System.Drawing.Size(171, 22)
         Me.AboutSytatoToolStripMenuItem.Text = "About"
         '
-        'BenchmarkToolStripMenuItem1
+        'BenchmarkToolStripMenuItem
         '
-        Me.BenchmarkToolStripMenuItem1.Name = "BenchmarkToolStripMenuItem1"
-        Me.BenchmarkToolStripMenuItem1.Size = New System.Drawing.Size(79, 20)
-        Me.BenchmarkToolStripMenuItem1.Text = "Benchmark"
+        Me.BenchmarkToolStripMenuItem.Name = "BenchmarkToolStripMenuItem"
+        Me.BenchmarkToolStripMenuItem.Size = New System.Drawing.Size(79, 20)
+        Me.BenchmarkToolStripMenuItem.Text = "Benchmark"
         '
         'RemToolStripMenuItem
         '
@@ -977,7 +977,7 @@ Partial Class Form1
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents OpenArchiveToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CommandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpContentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
@@ -1021,14 +1021,14 @@ Partial Class Form1
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents BenchmarkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CleanWindowsTemporaryFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CommandLineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SystemInformationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClearPrefetchFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutSytatoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents BenchmarkToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BenchmarkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -708,7 +708,7 @@ Public Class Form1
         frmPassword.Show()
     End Sub
 
-    Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         If PackWorker.IsBusy Then
             PackWorker.CancelAsync()
 
@@ -820,7 +820,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub ToolStripButton5_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
+    Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
         frmUnpack.Show()
     End Sub
 
@@ -897,7 +897,7 @@ Public Class Form1
         frmUnpack.Show()
     End Sub
 
-    Private Sub CommandToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CommandToolStripMenuItem.Click
+    Private Sub ToolsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolsToolStripMenuItem.Click
 
     End Sub
 
@@ -909,7 +909,7 @@ Public Class Form1
         Application.Exit()
     End Sub
 
-    Private Sub CommandLineToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CommandLineToolStripMenuItem.Click
+    Private Sub SystemInformationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SystemInformationToolStripMenuItem.Click
         TextBox1.Clear()
         ' Start the cmd.exe process
         Dim startInfo As New ProcessStartInfo()
@@ -957,7 +957,7 @@ Public Class Form1
     End Sub
 
     Private Delegate Sub AppendTextDelegate(ByVal text As String)
-    Private Sub BenchmarkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BenchmarkToolStripMenuItem.Click
+    Private Sub CleanWindowsTemporaryFilesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CleanWindowsTemporaryFilesToolStripMenuItem.Click
         TextBox1.Clear()
         ' Start the cmd.exe process
         Dim startInfo As New ProcessStartInfo()
@@ -1007,7 +1007,7 @@ Public Class Form1
         TextBox1.Clear()
     End Sub
 
-    Private Sub BenchmarkToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles BenchmarkToolStripMenuItem1.Click
+    Private Sub BenchmarkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BenchmarkToolStripMenuItem.Click
         Benchmark.Show()
 
     End Sub

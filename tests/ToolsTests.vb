@@ -7,7 +7,7 @@ Public Class ToolsTests
     Public Sub SystemInformationShowsThisMachine()
         Run(Sub()
                 Window.Show()
-                Window.CommandLineToolStripMenuItem.PerformClick()
+                Window.SystemInformationToolStripMenuItem.PerformClick()
                 WaitFor(Function() Window.TextBox1.Text.Contains("Total Physical Memory:"), "systeminfo")
                 Assert.Contains("Host Name:                 " & Environment.MachineName, Window.TextBox1.Text)
             End Sub)
@@ -23,7 +23,7 @@ Public Class ToolsTests
                 File.WriteAllText(Path.Combine(drive, "Windows", "Temp", "sub", "b.tmp"), "b")
                 File.WriteAllText(Path.Combine(drive, "Windows", "keep.txt"), "k")
                 Window.Show()
-                Window.BenchmarkToolStripMenuItem.PerformClick()
+                Window.CleanWindowsTemporaryFilesToolStripMenuItem.PerformClick()
                 WaitFor(Function() Window.TextBox1.Text.Contains("b.tmp") AndAlso Window.TextBox1.Text.Contains("a.tmp"), "del")
 
                 Assert.Contains("Deleted file - C:\Windows\Temp\a.tmp", Window.TextBox1.Text)
@@ -74,7 +74,7 @@ Public Class ToolsTests
     Public Sub BenchmarkShowsProcessorAndTimes()
         Run(Sub()
                 Window.Show()
-                Window.BenchmarkToolStripMenuItem1.PerformClick()
+                Window.BenchmarkToolStripMenuItem.PerformClick()
                 Dim bench As Benchmark = Global.Sytato.My.MyProject.Forms.Benchmark
                 WaitFor(Function() bench.lblCompressionTime.Text <> "000 ms" AndAlso Not bench.Label7.Text.StartsWith("%%"), "a benchmark pass")
                 Assert.Matches("^\d+ ms$", bench.lblDecompressionTime.Text)
