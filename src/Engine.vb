@@ -12,7 +12,7 @@ Module Engine
     Sub CreateEncryptedArchive(files As String(), archiveName As String, password As String, worker As BackgroundWorker)
         Try
             Using fileStream As New FileStream(archiveName, FileMode.Create)
-                Using defaud As New DeflateStream(fileStream, CompressionMode.Compress)
+                Using deflateStream As New DeflateStream(fileStream, CompressionMode.Compress)
                     For Each file As String In files
                         If worker.CancellationPending Then
                             Return
@@ -30,12 +30,12 @@ Module Engine
                         Dim passwordHash As Byte() = ComputeSHA256Hash(Encoding.UTF8.GetBytes(password), salt)
                         Dim encryptedData() As Byte = EncryptData(fileData, passwordHash, salt)
 
-                        Dim encryptedFileName As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(fileName))
+                        Dim encodedFileName As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(fileName))
 
-                        WriteInt32(defaud, encryptedData.Length)
-                        WriteString(defaud, encryptedFileName)
-                        defaud.Write(encryptedData, 0, encryptedData.Length)
-                        Dim percentComplete = CDbl(Array.IndexOf(files, file) + 1) / CDbl(files.Length) * 100
+                        WriteInt32(deflateStream, encryptedData.Length)
+                        WriteString(deflateStream, encodedFileName)
+                        deflateStream.Write(encryptedData, 0, encryptedData.Length)
+                        Dim percentComplete = (Array.IndexOf(files, file) + 1) / files.Length * 100
                         worker.ReportProgress(CInt(percentComplete), "Packing " & fileName)
                     Next
                 End Using
@@ -52,7 +52,7 @@ Module Engine
     Sub ExtractEncryptedArchive(archiveName As String, password As String, unpackTo As String, worker As BackgroundWorker)
         Try
             Using fileStream As New FileStream(archiveName, FileMode.Open)
-                Using defaud As New DeflateStream(fileStream, CompressionMode.Decompress)
+                Using deflateStream As New DeflateStream(fileStream, CompressionMode.Decompress)
                     Dim bytesRead As Integer
                     While True
                         If worker.CancellationPending Then
@@ -60,22 +60,22 @@ Module Engine
                         End If
 
                         Dim lengthBytes = New Byte(3) {}
-                        bytesRead = ReadFully(defaud, lengthBytes)
+                        bytesRead = ReadFully(deflateStream, lengthBytes)
 
                         If bytesRead = 0 Then
                             Exit While
                         End If
 
                         Dim length As Integer = BitConverter.ToInt32(lengthBytes, 0)
-                        Dim encryptedFileName As String = ReadString(defaud)
+                        Dim encodedFileName As String = ReadString(deflateStream)
                         Dim encryptedData(length - 1) As Byte
-                        ReadFully(defaud, encryptedData)
+                        ReadFully(deflateStream, encryptedData)
 
                         Dim salt = New Byte(15) {}
                         Array.Copy(encryptedData, 0, salt, 0, 16)
                         Dim passwordHash = ComputeSHA256Hash(Encoding.UTF8.GetBytes(password), salt)
                         Dim decryptedData As Byte() = DecryptData(encryptedData, passwordHash, salt)
-                        Dim fileName = Encoding.UTF8.GetString(Convert.FromBase64String(encryptedFileName))
+                        Dim fileName = Encoding.UTF8.GetString(Convert.FromBase64String(encodedFileName))
                         Dim filePath As String = Path.Combine(unpackTo, fileName)
                         If Not IsInsideFolder(unpackTo, filePath) Then
                             Throw New IOException("Invalid file name in archive: " & fileName)
@@ -83,7 +83,7 @@ Module Engine
                         Using outFile = New FileStream(filePath, FileMode.Create, FileAccess.Write)
                             outFile.Write(decryptedData, 0, decryptedData.Length)
                         End Using
-                        Dim percentComplete = CDbl(fileStream.Position) / CDbl(fileStream.Length) * 100
+                        Dim percentComplete = fileStream.Position / fileStream.Length * 100
                         worker.ReportProgress(CInt(percentComplete), "Extracting " & fileName)
 
                     End While
@@ -205,10 +205,10 @@ Module Engine
 
     Function ComputeSHA256Hash(data As Byte(), salt As Byte()) As Byte()
         Using hashFunction As SHA256Managed = New SHA256Managed()
-            Dim salted_data = New Byte(data.Length + salt.Length - 1) {}
-            Array.Copy(data, salted_data, data.Length)
-            Array.Copy(salt, 0, salted_data, data.Length, salt.Length)
-            Return hashFunction.ComputeHash(salted_data)
+            Dim saltedData = New Byte(data.Length + salt.Length - 1) {}
+            Array.Copy(data, saltedData, data.Length)
+            Array.Copy(salt, 0, saltedData, data.Length, salt.Length)
+            Return hashFunction.ComputeHash(saltedData)
         End Using
     End Function
 

@@ -370,21 +370,21 @@ Public Class Form1
                             Exit While
                         End If
 
-                        ' Read the entry path length, entry path, and entry length
-                        Dim pathLengthBytes(3) As Byte
-                        Dim pathLengthRead As Integer = ReadFully(decompressionStream, pathLengthBytes)
-                        If pathLengthRead = 0 Then Exit While
-                        Dim encryptedPathLength As Integer = BitConverter.ToInt32(pathLengthBytes, 0)
+                        ' Read the entry data length, the entry name and the entry data
+                        Dim dataLengthBytes(3) As Byte
+                        Dim dataLengthRead As Integer = ReadFully(decompressionStream, dataLengthBytes)
+                        If dataLengthRead = 0 Then Exit While
+                        Dim encryptedDataLength As Integer = BitConverter.ToInt32(dataLengthBytes, 0)
 
-                        Dim encryptedPath As String = ReadString(decompressionStream)
-                        Dim encryptedData As Byte() = ReadEntryData(decompressionStream, encryptedPathLength)
+                        Dim encodedPath As String = ReadString(decompressionStream)
+                        Dim encryptedData As Byte() = ReadEntryData(decompressionStream, encryptedDataLength)
                         Dim salt(15) As Byte
                         Array.Copy(encryptedData, 0, salt, 0, 16) ' Extract salt (first 16 bytes)
                         Dim key As Byte() = ComputeSHA256Hash(Encoding.UTF8.GetBytes(password), salt)
                         Dim decryptedData As Byte() = DecryptData(encryptedData, key, salt)
 
 
-                        Dim originalPath As String = Encoding.UTF8.GetString(Convert.FromBase64String(encryptedPath))
+                        Dim originalPath As String = Encoding.UTF8.GetString(Convert.FromBase64String(encodedPath))
                         Dim originalLength As Long = decryptedData.Length
                         Dim sizeText As String = FormatFileSize(originalLength)
                         DataGridView2.Invoke(New MethodInvoker(Sub() DataGridView2.Rows.Add(originalPath, Path.GetExtension(originalPath), sizeText)))
@@ -450,16 +450,16 @@ Public Class Form1
 
                             Return
                         End If
-                        ' Read the entry path length, entry path, and entry length
-                        Dim pathLengthBytes(3) As Byte
-                        Dim pathLengthRead As Integer = ReadFully(decompressionStream, pathLengthBytes)
-                        If pathLengthRead = 0 Then Exit While
-                        Dim encryptedPathLength As Integer = BitConverter.ToInt32(pathLengthBytes, 0)
+                        ' Read the entry data length, the entry name and the entry data
+                        Dim dataLengthBytes(3) As Byte
+                        Dim dataLengthRead As Integer = ReadFully(decompressionStream, dataLengthBytes)
+                        If dataLengthRead = 0 Then Exit While
+                        Dim encryptedDataLength As Integer = BitConverter.ToInt32(dataLengthBytes, 0)
 
-                        Dim encryptedPath As String = ReadString(decompressionStream)
-                        Dim encryptedData As Byte() = ReadEntryData(decompressionStream, encryptedPathLength)
+                        Dim encodedPath As String = ReadString(decompressionStream)
+                        Dim encryptedData As Byte() = ReadEntryData(decompressionStream, encryptedDataLength)
 
-                        bytesRead += pathLengthRead + encryptedPathLength
+                        bytesRead += dataLengthRead + encryptedDataLength
 
                         Dim salt(15) As Byte
                         Array.Copy(encryptedData, 0, salt, 0, 16) ' Extract salt (first 16 bytes)
@@ -467,7 +467,7 @@ Public Class Form1
                         Dim decryptedData As Byte() = DecryptData(encryptedData, key, salt)
 
                         ' Check if the decrypted file path matches the file to extract
-                        Dim originalPath As String = Encoding.UTF8.GetString(Convert.FromBase64String(encryptedPath))
+                        Dim originalPath As String = Encoding.UTF8.GetString(Convert.FromBase64String(encodedPath))
                         If originalPath = entryName Then
                             File.WriteAllBytes(outputPath, decryptedData)
 
