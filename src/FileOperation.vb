@@ -113,14 +113,14 @@ Module FileOperation
     End Function
 
     Sub renamefile()
-        Dim selectedrows As Integer
+        Dim selectedIndex As Integer
         With Form1
             If .DataGridView1.SelectedRows.Count = 1 Then
 
-                selectedrows = .DataGridView1.SelectedRows.Item(0).Index
+                selectedIndex = .DataGridView1.SelectedRows.Item(0).Index
 
-                Dim selectedFileName As String = .DataGridView1.Rows(selectedrows).Cells(0).Value.ToString()
-                Dim selectedFilePath As String = .DataGridView1.Rows(selectedrows).Cells(3).Value.ToString()
+                Dim selectedFileName As String = .DataGridView1.Rows(selectedIndex).Cells(0).Value.ToString()
+                Dim selectedFilePath As String = .DataGridView1.Rows(selectedIndex).Cells(3).Value.ToString()
 
                 Dim fileExtension As String = IO.Path.GetExtension(selectedFileName)
                 Dim fileNameWithoutExtension As String = IO.Path.GetFileNameWithoutExtension(selectedFileName)
@@ -133,8 +133,8 @@ Module FileOperation
                         Try
                             IO.File.Move(selectedFilePath, newFilePath)
 
-                            .DataGridView1.Rows(selectedrows).Cells(0).Value = newFileNameWithExtension
-                            .DataGridView1.Rows(selectedrows).Cells(3).Value = newFilePath
+                            .DataGridView1.Rows(selectedIndex).Cells(0).Value = newFileNameWithExtension
+                            .DataGridView1.Rows(selectedIndex).Cells(3).Value = newFilePath
                         Catch ex As Exception
                             MessageBox.Show("Failed to rename the file: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
@@ -149,9 +149,9 @@ Module FileOperation
     Sub openfilelocation()
         With Form1
             If .DataGridView1.SelectedRows.Count = 1 Then
-                Dim selectedrows As Integer
-                selectedrows = .DataGridView1.SelectedRows.Item(0).Index
-                Dim selectedFilePath As String = .DataGridView1.Rows(selectedrows).Cells(3).Value.ToString()
+                Dim selectedIndex As Integer
+                selectedIndex = .DataGridView1.SelectedRows.Item(0).Index
+                Dim selectedFilePath As String = .DataGridView1.Rows(selectedIndex).Cells(3).Value.ToString()
                 Process.Start("explorer.exe", "/select,""" & selectedFilePath & """")
             End If
         End With

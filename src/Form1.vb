@@ -47,12 +47,12 @@ Public Class Form1
         Try
 
             ' Get the icon from resources
-            Dim iconStream As Icon = My.Resources.arixlogo
+            Dim archiveIcon As Icon = My.Resources.arixlogo
 
             ' Save the icon to a temporary file
             Dim iconPath As String = Path.Combine(Path.GetTempPath(), "sytato.ico")
             Using fileStream As New FileStream(iconPath, FileMode.Create)
-                iconStream.Save(fileStream)
+                archiveIcon.Save(fileStream)
             End Using
 
             ' Get the current executable path
@@ -592,14 +592,12 @@ Public Class Form1
 
     End Sub
     Private Sub PackWorker_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles PackWorker.ProgressChanged
-        Dim ProgressPercentage As Double = e.ProgressPercentage
-
         ' Update the progress bar
-        Prog1.Value = CInt(ProgressPercentage)
-        lbpersen.Text = String.Format("{0:0}%", ProgressPercentage)
+        Prog1.Value = e.ProgressPercentage
+        lbpersen.Text = String.Format("{0:0}%", e.ProgressPercentage)
         ' Append text to the TextBox
         TextBox1.AppendText(CStr(e.UserState) & vbCrLf)
-        Me.Text = String.Format("{0:0}%", ProgressPercentage) & " - Creating : " & archivef
+        Me.Text = String.Format("{0:0}%", e.ProgressPercentage) & " - Creating : " & archivef
         Application.DoEvents()
 
 
@@ -768,14 +766,12 @@ Public Class Form1
     End Sub
 
     Private Sub UnpackWorker_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles UnpackWorker.ProgressChanged
-        Dim ProgressPercentage As Double = e.ProgressPercentage
-
         ' Update the progress bar
-        Prog1.Value = CInt(ProgressPercentage)
-        lbpersen.Text = String.Format("{0:0}%", ProgressPercentage)
+        Prog1.Value = e.ProgressPercentage
+        lbpersen.Text = String.Format("{0:0}%", e.ProgressPercentage)
         ' Append text to the TextBox
         TextBox1.AppendText(CStr(e.UserState) & vbCrLf)
-        Me.Text = String.Format("{0:0}%", ProgressPercentage) & " - Extracting : " & archivePath
+        Me.Text = String.Format("{0:0}%", e.ProgressPercentage) & " - Extracting : " & archivePath
         Application.DoEvents()
 
     End Sub

@@ -165,8 +165,8 @@ Public Class checkUpdates
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        Label2.Visible = Label2.Visible = False
-        Label3.Visible = Label3.Visible = False
+        Label2.Visible = Not Label2.Visible
+        Label3.Visible = Not Label3.Visible
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
